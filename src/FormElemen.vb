@@ -133,7 +133,7 @@ Public Class FormElemen
         Dim WC As System.Net.WebClient
         Dim Reader As System.IO.StreamReader
         Try
-            url = "https://elements.example/assets/api/" + elemenExports
+            url = db_server + "/assets/api/" + elemenExports
             WC = New System.Net.WebClient()
             Reader = New System.IO.StreamReader(WC.OpenRead(url))
             hasil = Reader.ReadToEnd()

@@ -76,7 +76,7 @@ Module ModuleChrome
         End If
         ResetWA()
         Try
-            driver.Navigate.GoToUrl("https://web.whatsapp.com")
+            driver.Navigate.GoToUrl(My.Settings.wa_url)
         Catch ex As Exception
         End Try
     End Sub
@@ -124,19 +124,19 @@ Module ModuleChrome
             If lastNotifProvider = 1 Then
             ElseIf dstNotif.Substring(0, 2) = "62" Then
                 Try
-                    driver.Navigate.GoToUrl("https://web.whatsapp.com/send?phone=" & dstNotif & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & notifMsg)
                     fillChat = True
                 Catch ex As Exception
                 End Try
             ElseIf dstNotif.Substring(0, 2) = "08" Then
                 Try
-                    driver.Navigate.GoToUrl("https://web.whatsapp.com/send?phone=62" & dstNotif.Substring(1) & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=62" & dstNotif.Substring(1) & "&text=" & notifMsg)
                     fillChat = True
                 Catch ex As Exception
                 End Try
             Else
                 Try
-                    driver.Navigate.GoToUrl("https://web.whatsapp.com/send?phone=" & dstNotif & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & notifMsg)
                     fillChat = True
                 Catch ex As Exception
                 End Try
@@ -150,7 +150,7 @@ Module ModuleChrome
             lastProces = "Open New Page"
             If lastNotifProvider = 0 Or lastNotifProvider = 2 Then
                 Try
-                    driver.Navigate.GoToUrl("https://web.whatsapp.com/")
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/")
                     lastNotifProvider = 1
                 Catch ex As Exception
                 End Try
@@ -159,17 +159,17 @@ Module ModuleChrome
             lastProces = "Open New Page"
             If dstNotif.Substring(0, 2) = "62" Then
                 Try
-                    driver.Navigate.GoToUrl("https://web.whatsapp.com/send?phone=" & dstNotif & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & notifMsg)
                 Catch ex As Exception
                 End Try
             ElseIf dstNotif.Substring(0, 2) = "08" Then
                 Try
-                    driver.Navigate.GoToUrl("https://web.whatsapp.com/send?phone=62" & dstNotif.Substring(1) & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=62" & dstNotif.Substring(1) & "&text=" & notifMsg)
                 Catch ex As Exception
                 End Try
             Else
                 Try
-                    driver.Navigate.GoToUrl("https://web.whatsapp.com/send?phone=" & dstNotif & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & notifMsg)
                 Catch ex As Exception
                 End Try
             End If
@@ -405,7 +405,7 @@ Module ModuleChrome
         End If
         lastProces = "Open New Page"
         Try
-            driver.Navigate.GoToUrl("https://messages.google.com/web/conversations/new")
+            driver.Navigate.GoToUrl(My.Settings.sms_url)
             startSMS = True
         Catch ex As Exception
             startSMS = False
