@@ -28,7 +28,6 @@ Public Module StandInServer
     Public ReadOnly WhatsApp As New List(Of NameValueCollection)
     Public ReadOnly SMS As New List(Of NameValueCollection)
     Private ReadOnly Scanned As New HashSet(Of String)
-    Private ReadOnly Gate As New Object()
     Private listener As HttpListener
 
     Sub Main(args As String())
@@ -74,7 +73,7 @@ Public Module StandInServer
         End If
         Dim status = 200, type = "text/plain", body As String
         Dim p = req.Url.AbsolutePath
-        SyncLock Gate
+        SyncLock Notifs
             body = Answer(p, form, status, type)
         End SyncLock
         Dim bytes = Text.Encoding.UTF8.GetBytes(body)

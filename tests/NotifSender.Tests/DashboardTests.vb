@@ -142,8 +142,30 @@ Public Class DashboardTests
 
     <Fact>
     Sub HideMinimizeAndExit()
-        Dashboard.Show()
+        ' Exit ends the message loop of its thread, so each exit runs on a thread of its own.
+        Dim closes = Function(click As Action(Of FormDashboard)) As Boolean
+                         Dim closed = False
+                         Dim own As New Threading.Thread(
+                             Sub()
+                                 Dim d = Notif_Sender.My.MyProject.Forms.FormDashboard
+                                 d.Show()
+                                 click(d)
+                                 closed = d.IsDisposed
+                             End Sub)
+                         own.Start()
+                         own.Join()
+                         Return closed
+                     End Function
+        Assert.True(closes(Sub(d) d.Button1.PerformClick()))
+        Try
+            Assert.True(closes(Sub(d) d.ExitToolStripMenuItem.PerformClick()))
+            Assert.ThrowsAny(Of Exception)(Function() driver.Url)
+        Finally
+            OpenBrowser()
+        End Try
+
         Dim minimized = Function() Pump(Function() Dashboard.WindowState = FormWindowState.Minimized, 3)
+        Dashboard.Show()
         Dashboard.HideToolStripMenuItem.PerformClick()
         Assert.True(minimized())
         Notif_Sender.My.MyProject.Forms.FormDashboard = Nothing
@@ -151,23 +173,5 @@ Public Class DashboardTests
         Assert.False(minimized())
         Dashboard.ButtonMinimize.PerformClick()
         Assert.True(minimized())
-
-        ' Exit ends the message loop of its thread, so it runs on one of its own.
-        Dim closed = False
-        Dim own As New Threading.Thread(
-            Sub()
-                Dim d = Notif_Sender.My.MyProject.Forms.FormDashboard
-                d.Show()
-                d.ExitToolStripMenuItem.PerformClick()
-                closed = d.IsDisposed
-            End Sub)
-        own.Start()
-        own.Join()
-        Try
-            Assert.True(closed)
-            Assert.ThrowsAny(Of Exception)(Function() driver.Url)
-        Finally
-            OpenBrowser()
-        End Try
     End Sub
 End Class
