@@ -216,13 +216,14 @@ Public Class FormDashboard
 
             End If
 
-            ' Without a WhatsApp login, operators get a Telegram alert and WhatsApp is reset.
+            ' Without a WhatsApp login, operators get a Telegram alert and WhatsApp and SMS are reset.
             ' Otherwise the whole pipeline is restarted.
             If wa_log_in = False Then
                 teleMsg = "<b>" & provider & " ERROR</b> [" & lastProces & "]" & vbNewLine & "[" & dstNotif & "] " & notifMsg
                 TextBoxError.Text = "[WHATSAPP] Need Login [" & lastProces & "]" & vbNewLine & "[" & dstNotif & "] " & notifMsg
                 SendTelegram()
                 ResetWA()
+                ResetSMS()
             Else
                 teleMsg = "<b>" & provider & " ERROR</b> [" & lastProces & "]" & vbNewLine & "[" & dstNotif & "] " & notifMsg
                 TextBoxError.Text = "" & provider & " ERROR [" & lastProces & "]" & vbNewLine & "[" & dstNotif & "] " & notifMsg

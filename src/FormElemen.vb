@@ -137,6 +137,8 @@ Public Class FormElemen
             WC = New System.Net.WebClient()
             Reader = New System.IO.StreamReader(WC.OpenRead(url))
             hasil = Reader.ReadToEnd()
+            Reader.Close()
+            WC.Dispose()
             If mode = True Then
                 ' This appears as soon as the download finishes, before any parsing, so a JSON
                 ' error message can still follow it.

@@ -10,6 +10,7 @@ Module ModuleChrome
     Public countCekDriver As Object = 0
 
     Public Sub OpenBrowser()
+        ops = New ChromeOptions()
         srv = ChromeDriverService.CreateDefaultService
         srv.HideCommandPromptWindow = True
         ops.AddArgument("--user-data-dir=C://RN_Cookies/" + My.Settings.notif_cookie)
@@ -17,7 +18,7 @@ Module ModuleChrome
             driver = New ChromeDriver(srv, ops)
             statusDriver = driver.ToString
         Catch ex As Exception
-
+            srv.Dispose()
         End Try
     End Sub
 
@@ -124,19 +125,19 @@ Module ModuleChrome
             If lastNotifProvider = 1 Then
             ElseIf dstNotif.Substring(0, 2) = "62" Then
                 Try
-                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & Uri.EscapeDataString(notifMsg))
                     fillChat = True
                 Catch ex As Exception
                 End Try
             ElseIf dstNotif.Substring(0, 2) = "08" Then
                 Try
-                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=62" & dstNotif.Substring(1) & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=62" & dstNotif.Substring(1) & "&text=" & Uri.EscapeDataString(notifMsg))
                     fillChat = True
                 Catch ex As Exception
                 End Try
             Else
                 Try
-                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & Uri.EscapeDataString(notifMsg))
                     fillChat = True
                 Catch ex As Exception
                 End Try
@@ -159,17 +160,17 @@ Module ModuleChrome
             lastProces = "Open New Page"
             If dstNotif.Substring(0, 2) = "62" Then
                 Try
-                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & Uri.EscapeDataString(notifMsg))
                 Catch ex As Exception
                 End Try
             ElseIf dstNotif.Substring(0, 2) = "08" Then
                 Try
-                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=62" & dstNotif.Substring(1) & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=62" & dstNotif.Substring(1) & "&text=" & Uri.EscapeDataString(notifMsg))
                 Catch ex As Exception
                 End Try
             Else
                 Try
-                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & notifMsg)
+                    driver.Navigate.GoToUrl(My.Settings.wa_url & "/send?phone=" & dstNotif & "&text=" & Uri.EscapeDataString(notifMsg))
                 Catch ex As Exception
                 End Try
             End If

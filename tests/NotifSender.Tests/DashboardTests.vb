@@ -129,6 +129,8 @@ Public Class DashboardTests
         Assert.StartsWith("<b>Whatsapp Auth ERROR</b> [Klik Send]", alert("text"))
         Assert.False(prosesPersonalWA)
         Assert.StartsWith("[WHATSAPP] Need Login [Klik Send]", Dashboard.TextBoxError.Text)
+        notifMode = 2 : prosesSMS = True
+        Assert.True(Pump(Function() Not prosesSMS, 10))
 
         ' Logged in, the pipeline is restarted instead, with no alert.
         StandInServer.Telegram.Clear()

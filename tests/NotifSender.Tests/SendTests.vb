@@ -44,9 +44,9 @@ Public Class SendTests
     <Fact>
     Sub PersonalMessageTo08And62Numbers()
         WhatsAppLogin(True)
-        Send(Queue("081234567890", "Halo satu", 1), Queue("6281234567891", "Halo dua", 1))
+        Send(Queue("081234567890", "Halo satu", 1), Queue("6281234567891", "Halo dua & tiga + 4 #5", 1))
         Assert.Equal({"2", "2"}, StandInServer.Notifs.Select(Function(n) n.status))
-        Assert.Equal({"6281234567890: Halo satu", "6281234567891: Halo dua"}, Kept(StandInServer.WhatsApp))
+        Assert.Equal({"6281234567890: Halo satu", "6281234567891: Halo dua & tiga + 4 #5"}, Kept(StandInServer.WhatsApp))
     End Sub
 
     <Fact>
