@@ -29,6 +29,7 @@ Public Module StandInServer
     Public ReadOnly SMS As New List(Of NameValueCollection)
     Private ReadOnly Scanned As New HashSet(Of String)
     Private listener As HttpListener
+    Private loopThread As Threading.Thread
 
     Sub Main(args As String())
         Start(If(args.Length > 0, CInt(args(0)), 8080))
@@ -45,7 +46,7 @@ Public Module StandInServer
         listener = New HttpListener()
         listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
         listener.Start()
-        Dim loopThread As New Threading.Thread(
+        loopThread = New Threading.Thread(
             Sub()
                 While listener.IsListening
                     Try
@@ -61,6 +62,9 @@ Public Module StandInServer
 
     Public Sub [Stop]()
         listener.Close()
+        ' Mono's GetContext does not return once the listener is closed.
+        loopThread.Abort()
+        loopThread.Join()
     End Sub
 
     Private Sub Handle(ctx As HttpListenerContext)
