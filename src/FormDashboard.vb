@@ -37,7 +37,7 @@ Public Class FormDashboard
                 Dim status As String = json_.StringOf("status")
                 Dim mode As String = json_.StringOf("mode")
 
-                ' The cell order must match the column indices in Dgv and TimerProses_Tick.
+                ' The cell order must match the column indices in Dgv and TimerNotifProses_Tick.
                 DataGridViewNotif.Rows.Add(New String() {id_notif, insertTime, phone, text, status, mode})
 
             Next
@@ -46,7 +46,7 @@ Public Class FormDashboard
     End Sub
 
     ''' <summary>
-    ''' Columns 0 (id), 2 (phone), 3 (text) and 5 (mode) are read by index in TimerProses_Tick, so
+    ''' Columns 0 (id), 2 (phone), 3 (text) and 5 (mode) are read by index in TimerNotifProses_Tick, so
     ''' their order must not change.
     ''' </summary>
     Sub Dgv()
@@ -77,13 +77,13 @@ Public Class FormDashboard
         End With
     End Sub
 
-    Private Sub TimerTampil_Tick(sender As Object, e As EventArgs) Handles TimerNotifTampil.Tick
+    Private Sub TimerNotifTampil_Tick(sender As Object, e As EventArgs) Handles TimerNotifTampil.Tick
 
         TampilNotif()
 
     End Sub
 
-    Private Sub TimerProses_Tick(sender As Object, e As EventArgs) Handles TimerNotifProses.Tick
+    Private Sub TimerNotifProses_Tick(sender As Object, e As EventArgs) Handles TimerNotifProses.Tick
 
         If prosesSMS = False And notifRunning = True Then CheckWALogin()
         ' Only one notification is handled at a time. A pending status report (synchrone_run) also
@@ -154,7 +154,7 @@ Public Class FormDashboard
         WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub FormBot_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormDashboard_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dgv()
         TimerIndikator.Start()
@@ -166,7 +166,7 @@ Public Class FormDashboard
 
     End Sub
 
-    Private Sub TimerEksekusi_Tick(sender As Object, e As EventArgs) Handles TimerNotifEksekusi.Tick
+    Private Sub TimerNotifEksekusi_Tick(sender As Object, e As EventArgs) Handles TimerNotifEksekusi.Tick
 
         If notifRunning = False Then Exit Sub
 
@@ -176,7 +176,7 @@ Public Class FormDashboard
 
     End Sub
 
-    Private Sub TimerReset_Tick(sender As Object, e As EventArgs) Handles TimerResetNotif.Tick
+    Private Sub TimerResetNotif_Tick(sender As Object, e As EventArgs) Handles TimerResetNotif.Tick
 
         If notifRunning = False Then
             delayCount = 0
@@ -354,7 +354,7 @@ Public Class FormDashboard
         Indicator()
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles ButtonMinimize.Click
+    Private Sub ButtonMinimize_Click(sender As Object, e As EventArgs) Handles ButtonMinimize.Click
         WindowState = FormWindowState.Minimized
     End Sub
 

@@ -23,11 +23,11 @@ Public Class FormElemen
             TextBoxSMSInputChatVal.Text = .sms_el_input_chat
         End With
     End Sub
-    Private Sub FormSettingWA_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FormElemen_Load(sender As Object, e As EventArgs) Handles Me.Load
         Tampil()
     End Sub
 
-    Private Sub ButtonButton_Click(sender As Object, e As EventArgs) Handles ButtonSend.Click
+    Private Sub ButtonSend_Click(sender As Object, e As EventArgs) Handles ButtonSend.Click
         With My.Settings
             .wa_el_send = TextBoxButtonSend.Text
 
@@ -35,7 +35,7 @@ Public Class FormElemen
         End With
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles ButtonFail.Click
+    Private Sub ButtonFail_Click(sender As Object, e As EventArgs) Handles ButtonFail.Click
         With My.Settings
             .wa_el_invalid = TextBoxInvalidNumber.Text
             .Save()
@@ -71,11 +71,7 @@ Public Class FormElemen
         End With
     End Sub
 
-    ''' <summary>
-    ''' Handles clauses decide which button this serves, not the method name. This one saves the
-    ''' new-chat path.
-    ''' </summary>
-    Private Sub ButtonClearSearch_Click(sender As Object, e As EventArgs) Handles ButtonNewChat1.Click
+    Private Sub ButtonNewChat1_Click(sender As Object, e As EventArgs) Handles ButtonNewChat1.Click
         With My.Settings
             If TextBoxNewChat.TextLength > 0 Then
                 .wa_el_new = TextBoxNewChat.Text
@@ -84,10 +80,7 @@ Public Class FormElemen
         End With
     End Sub
 
-    ''' <summary>
-    ''' This handler serves the first SMS send button.
-    ''' </summary>
-    Private Sub ButtonNewChat_Click(sender As Object, e As EventArgs) Handles ButtonSend1.Click
+    Private Sub ButtonSend1_Click(sender As Object, e As EventArgs) Handles ButtonSend1.Click
         With My.Settings
             If TextBoxSMSSend1.TextLength > 0 Then
                 .sms_el_send = TextBoxSMSSend1.Text
@@ -118,7 +111,7 @@ Public Class FormElemen
         ModuleAPI.ExportElement()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles ButtonSync.Click
+    Private Sub ButtonSync_Click(sender As Object, e As EventArgs) Handles ButtonSync.Click
         Synchrone_elemen()
     End Sub
     ''' <summary>
@@ -194,7 +187,7 @@ Public Class FormElemen
 
     End Sub
 
-    Private Sub Button1_Click_2(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         With My.Settings
             .wa_el_noContact = TextBoxNoContact.Text
             .Save()

@@ -8,23 +8,23 @@ Public Class FormTesElemen
         ModuleChrome.Find(TextBoxVal.Text)
     End Sub
 
-    Private Sub ButtonClick_Click_1(sender As Object, e As EventArgs) Handles ButtonClick.Click
+    Private Sub ButtonClick_Click(sender As Object, e As EventArgs) Handles ButtonClick.Click
         ModuleChrome.TestClick(TextBoxVal.Text)
     End Sub
 
-    Private Sub ButtonEnter_Click_1(sender As Object, e As EventArgs) Handles ButtonEnter.Click
+    Private Sub ButtonEnter_Click(sender As Object, e As EventArgs) Handles ButtonEnter.Click
         ModuleChrome.SendEnter(TextBoxVal.Text)
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ModuleChrome.SendCtrlA(TextBoxVal.Text)
     End Sub
 
-    Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ModuleChrome.SendDelete(TextBoxVal.Text)
     End Sub
 
-    Private Sub ButtonKeys_Click_1(sender As Object, e As EventArgs) Handles ButtonKeys.Click
+    Private Sub ButtonKeys_Click(sender As Object, e As EventArgs) Handles ButtonKeys.Click
         ' The XPath stays the first argument; the text to type comes from TextBoxKeys.
         ModuleChrome.SendKeys(TextBoxVal.Text, TextBoxKeys.Text)
     End Sub
