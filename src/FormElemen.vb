@@ -146,24 +146,16 @@ Public Class FormElemen
             ' Parse throws unless the root is a JSON object. The catch below reports it, and
             ' nothing is saved.
             Dim json As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(hasil)
-            Dim obj As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(hasil)
-            Dim test As String = hasil
-
-            ' Read back
-            Dim thingA As Newtonsoft.Json.Linq.JObject = Newtonsoft.Json.Linq.JObject.Parse(test)
             ' The children of a JObject are its properties, so each item fits the JProperty
             ' variable.
-            Dim list As List(Of Newtonsoft.Json.Linq.JToken) = thingA.Children().ToList
+            Dim list As List(Of Newtonsoft.Json.Linq.JToken) = json.Children().ToList
             Dim item As Newtonsoft.Json.Linq.JProperty
             For Each item In list
-                item.CreateReader()
-                For Each Item2 As Configuration.SettingsPropertyValue In My.Settings.PropertyValues
-                    Dim value = Item2.PropertyValue.ToString
-                    Dim Name = Item2.Name.ToString
+                For Each setting As Configuration.SettingsPropertyValue In My.Settings.PropertyValues
                     ' A key is only applied when it exactly equals a setting name. Renaming a
                     ' setting breaks the sync for that element.
-                    If Name = item.Name Then
-                        Item2.PropertyValue = item.Value
+                    If setting.Name = item.Name Then
+                        setting.PropertyValue = item.Value
                     End If
                 Next
             Next
