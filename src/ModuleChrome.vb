@@ -93,7 +93,7 @@ Module ModuleChrome
                 If authQR = auth Then
                     Exit Sub
                 End If
-                Dim stt = updateQR(auth, My.Settings.notif_token).ToString
+                Dim stt = updateQR(auth, My.Settings.notif_token)
                 If stt = "1" Then
                     authQR = auth
                 Else
@@ -523,8 +523,7 @@ Module ModuleChrome
     End Sub
     Public Sub SendEnter(val As String)
         Try
-            Dim valSend As String = val
-            With driver.FindElement(By.XPath(valSend))
+            With driver.FindElement(By.XPath(val))
                 .SendKeys(Keys.Enter)
             End With
         Catch ex As Exception
@@ -535,8 +534,7 @@ Module ModuleChrome
 
     Public Sub getAttrValue(val As String, attribute As String)
         Try
-            Dim valTarget As String = val
-            With driver.FindElement(By.XPath(valTarget))
+            With driver.FindElement(By.XPath(val))
                 Dim valAttr = .GetAttribute(attribute)
                 MsgBox("Value: " & valAttr)
             End With
@@ -547,8 +545,7 @@ Module ModuleChrome
 
     Public Sub SendCtrlA(val As String)
         Try
-            Dim valSend As String = val
-            With driver.FindElement(By.XPath(valSend))
+            With driver.FindElement(By.XPath(val))
                 .SendKeys(Keys.Control + "a")
             End With
         Catch ex As Exception
@@ -558,8 +555,7 @@ Module ModuleChrome
 
     Public Sub SendDelete(val As String)
         Try
-            Dim valSend As String = val
-            With driver.FindElement(By.XPath(valSend))
+            With driver.FindElement(By.XPath(val))
                 .SendKeys(Keys.Delete)
             End With
         Catch ex As Exception
