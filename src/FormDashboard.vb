@@ -46,8 +46,8 @@ Public Class FormDashboard
     End Sub
 
     ''' <summary>
-    ''' Columns 0 (id), 2 (phone), 3 (text) and 5 (mode) are read by index in TimerNotifProses_Tick, so
-    ''' their order must not change.
+    ''' Columns 0 (id), 2 (phone), 3 (text) and 5 (mode) are read by index in TimerNotifProses_Tick,
+    ''' so their order must not change.
     ''' </summary>
     Sub Dgv()
         With DataGridViewNotif
@@ -226,7 +226,7 @@ Public Class FormDashboard
                 ResetSMS()
             Else
                 teleMsg = "<b>" & provider & " ERROR</b> [" & lastProces & "]" & vbNewLine & "[" & dstNotif & "] " & notifMsg
-                TextBoxError.Text = "" & provider & " ERROR [" & lastProces & "]" & vbNewLine & "[" & dstNotif & "] " & notifMsg
+                TextBoxError.Text = provider & " ERROR [" & lastProces & "]" & vbNewLine & "[" & dstNotif & "] " & notifMsg
                 StopNotif()
                 RunNotif()
             End If
